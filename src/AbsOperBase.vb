@@ -1,0 +1,40 @@
+Public MustInherit Class AbsOperBase
+    ''' <summary>
+    ''' Attempts to remove an absolute value.  The passed in parameters will include the whole original line
+    ''' for example.  So beforeabs = 1(+|-)2x and afterabs = (<4x^2 + 5x)(+|-)4 <- etc.  If insideAbs contains
+    ''' variables this section cannot remove the absolute values.
+    ''' </summary>
+    Public Function removeAbs(ByVal insideAbs As ComplexPolyStr, ByVal beforeabs As String, ByVal afterabs As String) As StepHolder
+        Dim stemp As String
+        Dim perfectsquare, rightab As String
+        Dim everything As New StepHolder(Nothing)
+        ' Contents with variables, or more than one constant term, add no step here.
+        If (Not insideAbs.hasVariableNoConst) Then
+            'absoulute value is a constant.
+            If (insideAbs.numberOfTerms = 1) Then
+                'only one term
+                Dim tempexpr As New ExprStr(insideAbs.getExpr(0).str)
+                everything.startPoly = beforeabs
+                everything.endPoly = afterabs
+                rightab = "The_Real_Number_System.htm#Absolute_Value"
+                ' The result always carries an explicit "+" sign.
+                perfectsquare = "+" & tempexpr.absNoSign()
+                stemp = "The absolute value of #" & tempexpr.str & "# is #" & perfectsquare & "#, so the absolute value " & _
+                        "symbols can be removed."
+                ' Parentheses are dropped only when the absolute value stands alone on the line;
+                ' otherwise the signed result stays wrapped so it does not merge with neighbouring
+                ' terms.
+                If ((beforeabs = "" Or beforeabs = "+") _
+                    And afterabs = "") Then
+                    everything.add(perfectsquare, stemp, 1, insideAbs.str, rightab, False, False, False)
+                Else
+                    everything.add("(" & perfectsquare & ")", stemp, 1, insideAbs.str, rightab, False, False, False)
+                End If
+                ' Both tutorial levels point to the same link.
+                everything.setTutorialLastStep(2, rightab)
+                everything.setTutorialLastStep(3, rightab)
+            End If
+        End If
+        Return everything
+    End Function
+End Class
