@@ -6,7 +6,7 @@ Public MustInherit Class AbsOperBase
     ''' </summary>
     Public Function removeAbs(ByVal insideAbs As ComplexPolyStr, ByVal beforeabs As String, ByVal afterabs As String) As StepHolder
         Dim stemp As String
-        Dim perfectsquare, rightab As String
+        Dim absValue, rightab As String
         Dim everything As New StepHolder(Nothing)
         ' Contents with variables, or more than one constant term, add no step here.
         If (Not insideAbs.hasVariableNoConst) Then
@@ -18,17 +18,17 @@ Public MustInherit Class AbsOperBase
                 everything.endPoly = afterabs
                 rightab = "The_Real_Number_System.htm#Absolute_Value"
                 ' The result always carries an explicit "+" sign.
-                perfectsquare = "+" & tempexpr.absNoSign()
-                stemp = "The absolute value of #" & tempexpr.str & "# is #" & perfectsquare & "#, so the absolute value " & _
+                absValue = "+" & tempexpr.absNoSign()
+                stemp = "The absolute value of #" & tempexpr.str & "# is #" & absValue & "#, so the absolute value " & _
                         "symbols can be removed."
                 ' Parentheses are dropped only when the absolute value stands alone on the line;
                 ' otherwise the signed result stays wrapped so it does not merge with neighbouring
                 ' terms.
                 If ((beforeabs = "" Or beforeabs = "+") _
                     And afterabs = "") Then
-                    everything.add(perfectsquare, stemp, 1, insideAbs.str, rightab, False, False, False)
+                    everything.add(absValue, stemp, 1, insideAbs.str, rightab, False, False, False)
                 Else
-                    everything.add("(" & perfectsquare & ")", stemp, 1, insideAbs.str, rightab, False, False, False)
+                    everything.add("(" & absValue & ")", stemp, 1, insideAbs.str, rightab, False, False, False)
                 End If
                 ' Both tutorial levels point to the same link.
                 everything.setTutorialLastStep(2, rightab)
