@@ -13,7 +13,7 @@ Public MustInherit Class AbsOperBase
             'absoulute value is a constant.
             If (insideAbs.numberOfTerms = 1) Then
                 'only one term
-                Dim tempexpr As New ExprStr(insideAbs.getExpr(0).str)
+                Dim tempexpr As ExprStr = insideAbs.getExpr(0)
                 everything.startPoly = beforeabs
                 everything.endPoly = afterabs
                 rightab = "The_Real_Number_System.htm#Absolute_Value"
